@@ -23,7 +23,7 @@ Friend Module AddressWorker
         Try
             ' Uses the latest realtime coordinates; an empty list or a failed request lands in
             ' ExceptionExit.
-            Dim response As String = NetworkManager.ReadFromUrl(New UrlArg($"https://maps.googleapis.com/maps/api/geocode/json?latlng={SensorDataManager.DataRealtime.Latitude.Last},{SensorDataManager.DataRealtime.Longitude.Last}&key={My.Resources.ApiKeys.MapsApiKey}", NoticeCentre.NoticeCategory.GoogleApi, True))
+            Dim response As String = NetworkManager.ReadFromUrl(New UrlArg($"{My.Resources.ApiKeys.GeocodeUrl}?latlng={SensorDataManager.DataRealtime.Latitude.Last},{SensorDataManager.DataRealtime.Longitude.Last}&key={My.Resources.ApiKeys.MapsApiKey}", NoticeCentre.NoticeCategory.GoogleApi, True))
             ' The pattern depends on the exact spacing of the formatted_address key in the
             ' response and takes the first match.
             Dim rMatch As Match = Regex.Match(response, "(?<=""formatted_address"" : "").+?(?="",)")

@@ -9,8 +9,8 @@ Module ServerNoticeWorker
 
     Public Sub UpdateServerNotice()
         ' A call made while a fetch is already running is dropped, not queued. Nothing is fetched
-        ' unless the network state is Live.
-        If NetworkManager.NetworkState = NetworkCodes.Live AndAlso Not NoticeWorker.IsBusy Then
+        ' unless the network state is Online.
+        If NetworkManager.NetworkState = NetStates.Online AndAlso Not NoticeWorker.IsBusy Then
             NoticeWorker.RunWorkerAsync()
         End If
     End Sub

@@ -17,7 +17,7 @@ Module WeatherDataWorker
     Private Sub DownloadWeather(sender As Object, e As DoWorkEventArgs) Handles WeatherWorker.DoWork
         Dim cachedLocation As String = Path.GetTempPath() & "\Gonggi-Cached-Weather.json"
         Dim weatherApi As String = String.Empty
-        If Not useCachedData Then weatherApi = NetworkManager.ReadFromUrl(New UrlArg("https://www.kma.go.kr/wid/queryDFSRSS.jsp?zone=4139059300", NoticeCentre.NoticeCategory.WeatherApi, True))
+        If Not useCachedData Then weatherApi = NetworkManager.ReadFromUrl(New UrlArg(My.Resources.ApiKeys.WeatherUrl, NoticeCentre.NoticeCategory.WeatherApi, True))
         If String.IsNullOrEmpty(weatherApi) Then
             If File.Exists(cachedLocation) Then
                 weatherApi = File.ReadAllText(cachedLocation)

@@ -1,0 +1,4 @@
+Public Class FrmSettings
+    Inherits Form
+    Public Property TimeZoneSelection As TimeZoneInfo
+End Class

@@ -1,0 +1,3 @@
+Public Class FrmUpdate
+    Inherits Form
+End Class
