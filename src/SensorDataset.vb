@@ -77,7 +77,7 @@ Public Class SensorDataset
     End Function
 
     Public Function LastEntry() As SensorDataEntry
-        Dim i As Integer = Count() - IIf(Double.IsNaN(PM25.Last), 1, 2)
+        Dim i As Integer = Count() - IIf(Double.IsNaN(PM25.Last), 2, 1)
         Return New SensorDataEntry With {
             .DateTime = TimeCreated.SourceData(i),
             .Pm25 = PM25(i),
