@@ -25,6 +25,8 @@ Friend Module NetworkManager
                 Return result
             End Using
         Catch ex As Exception
+            ' An error answer holds its connection until it is closed.
+            TryCast(ex, Net.WebException)?.Response?.Close()
             If arg.RaiseNotice Then NoticeCentre.NoticeCentreManager.AddNotice(arg.Category, False, Nothing, False)
             Return String.Empty
         End Try

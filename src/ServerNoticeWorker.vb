@@ -23,6 +23,8 @@ Module ServerNoticeWorker
             Dim reader As New StreamReader(response.GetResponseStream())
 
             e.Result = reader.ReadToEnd()
+            ' An open response holds one of the host's few connections.
+            response.Close()
         Catch ex As Exception
             ' On any failure the result is "-1", so the completed handler always gets a string to
             ' pass on.

@@ -28,15 +28,25 @@ Public NotInheritable Class StandIn
     End Sub
 
     ''' <summary>
-    ''' A sensor.csv of count readings one minute apart, the last at lastTime, with PM2.5 10, 11, …
-    ''' PM10 twice that, temperature 1.5, at 37.39, 126.80.
+    ''' A sensor.csv of count readings one minute apart, the last at lastTime: PM2.5 10, PM10 20,
+    ''' temperature 1.5, at 37.39, 126.80.
     ''' </summary>
     Public Shared Function SensorReadings(count As Integer, lastTime As Date) As String
-        Dim lines As New List(Of String) From {"created_at,field1,field2,field3,field4,field5"}
-        For i = 0 To count - 1
-            Dim t As Date = lastTime.AddMinutes(i - count + 1)
-            lines.Add($"{t:yyyy-MM-dd'T'HH:mm:00'Z'},{10 + i},{2 * (10 + i)},1.5,37.39,126.80")
+        Dim csv As String = "created_at,field1,field2,field3,field4,field5" & vbLf
+        For i = count - 1 To 0 Step -1
+            csv &= Reading(lastTime.AddMinutes(-i), "10", "20")
         Next
-        Return String.Join(vbLf, lines) & vbLf
+        Return csv
+    End Function
+
+    Public Shared Function Reading(time As Date, pm25 As String, pm10 As String) As String
+        Return $"{time:yyyy-MM-dd'T'HH:mm:00'Z'},{pm25},{pm10},1.5,37.39,126.80" & vbLf
+    End Function
+
+    ''' <summary>
+    ''' Now, to the minute.
+    ''' </summary>
+    Public Shared Function ThisMinute() As Date
+        Return Date.UtcNow.AddSeconds(-Date.UtcNow.Second)
     End Function
 End Class

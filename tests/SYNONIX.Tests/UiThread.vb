@@ -4,6 +4,10 @@
 ''' </summary>
 Public NotInheritable Class UiThread
     Private Shared ReadOnly context As SynchronizationContext = StartLoop()
+    ''' <summary>
+    ''' An exception that the program's code threw on the UI thread outside a test's own call.
+    ''' </summary>
+    Private Shared loopFailure As Exception
 
     Private Shared Function StartLoop() As SynchronizationContext
         Dim ready As New ManualResetEvent(False)
@@ -11,6 +15,7 @@ Public NotInheritable Class UiThread
         Dim t As New Thread(Sub()
                                 loopContext = New WindowsFormsSynchronizationContext
                                 SynchronizationContext.SetSynchronizationContext(loopContext)
+                                AddHandler Application.ThreadException, Sub(sender, e) loopFailure = e.Exception
                                 ready.Set()
                                 Application.Run()
                             End Sub) With {.IsBackground = True}
@@ -50,8 +55,41 @@ Public NotInheritable Class UiThread
     Public Shared Sub WaitUntil(condition As Func(Of Boolean), Optional seconds As Integer = 20)
         Dim deadline As Date = Date.UtcNow.AddSeconds(seconds)
         Do Until Eval(condition)
+            If loopFailure IsNot Nothing Then Throw New InvalidOperationException("UI thread: " & loopFailure.ToString, loopFailure)
             If Date.UtcNow > deadline Then Throw New TimeoutException("condition not met in " & seconds & " s")
             Thread.Sleep(50)
         Loop
     End Sub
+
+    ''' <summary>
+    ''' Waits until the sensor data worker has no job left queued.
+    ''' </summary>
+    Public Shared Sub WaitForSensorJobs()
+        Dim jobQueue As Collections.IList = GetType(SensorDataWorker).GetField("jobQueue", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        WaitUntil(Function() jobQueue.Count = 0)
+    End Sub
+
+    ''' <summary>
+    ''' Starts the dashboard as the program does after a restart: a new main form on empty
+    ''' datasets, and waits until the downloads that its Load queues have completed.
+    ''' </summary>
+    Public Shared Function StartDashboard() As FrmDashboard
+        WaitForSensorJobs()
+        Run(Sub()
+                If SYNONIX.My.MyProject.Forms.FrmDashboard.Visible Then SYNONIX.My.MyProject.Forms.FrmDashboard.Close()
+                For Each feed As SensorFeed In {SensorFeed.Realtime, SensorFeed.DailyAverage, SensorFeed.WeeklyAverage}
+                    Dim dataset As SensorDataset = SensorDataManager.GetDataset(feed)
+                    Do While dataset.Count > 0
+                        dataset.TimeCreated.RemoveFirst()
+                    Loop
+                    dataset.PM25.Clear() : dataset.PM10.Clear() : dataset.Temperature.Clear()
+                    dataset.Latitude.Clear() : dataset.Longitude.Clear()
+                Next
+                SensorDataWorker.isDashboardInitialised = False
+                SYNONIX.My.MyProject.Forms.FrmDashboard.Show()
+            End Sub)
+        WaitUntil(Function() SensorDataWorker.isDashboardInitialised)
+        WaitForSensorJobs()
+        Return Eval(Function() SYNONIX.My.MyProject.Forms.FrmDashboard)
+    End Function
 End Class
