@@ -70,6 +70,14 @@ Public NotInheritable Class UiThread
     End Sub
 
     ''' <summary>
+    ''' Waits until a module's BackgroundWorker is no longer busy.
+    ''' </summary>
+    Public Shared Sub WaitWhileBusy(workerModule As Type, workerName As String)
+        Dim worker As ComponentModel.BackgroundWorker = workerModule.GetField("_" & workerName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        WaitUntil(Function() Not worker.IsBusy)
+    End Sub
+
+    ''' <summary>
     ''' Starts the dashboard as the program does after a restart: a new main form on empty
     ''' datasets, and waits until the downloads that its Load queues have completed.
     ''' </summary>
