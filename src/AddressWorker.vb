@@ -24,6 +24,8 @@ Friend Module AddressWorker
             ' Uses the latest realtime coordinates; an empty list or a failed request lands in
             ' ExceptionExit.
             Dim response As String = NetworkManager.ReadFromUrl(New UrlArg($"{My.Resources.ApiKeys.GeocodeUrl}?latlng={SensorDataManager.DataRealtime.Latitude.Last},{SensorDataManager.DataRealtime.Longitude.Last}&key={My.Resources.ApiKeys.MapsApiKey}", NoticeCentre.NoticeCategory.GoogleApi, True))
+            ' ReadFromUrl answers a failed request with an empty string.
+            If response = "" Then GoTo ExceptionExit
             ' The pattern depends on the exact spacing of the formatted_address key in the
             ' response and takes the first match.
             Dim rMatch As Match = Regex.Match(response, "(?<=""formatted_address"" : "").+?(?="",)")
