@@ -1,6 +1,5 @@
 ''' <summary>
 ''' The address lookup, the update check, the settings window and the time-zone window's tips.
-''' The sensor readings are the 120 of SensorDataTests, which shares the same dashboard.
 ''' </summary>
 Public Class SettingsTests
     Private Shared ReadOnly Property Forms As SYNONIX.My.MyProject.MyForms
@@ -15,12 +14,8 @@ Public Class SettingsTests
         ' The sensor stands at 37.39, 126.80; the first place is the farther one.
         StandIn.Write("places.csv", "lat,lng,address" & vbLf & "37.50,127.00,서울특별시 강남구" & vbLf & "37.38,126.79,경기도 시흥시 배곧동" & vbLf)
         StandIn.Write("sensor.csv", StandIn.SensorReadings(120, Date.UtcNow))
-        Dim firstStart As Boolean = Not SensorDataWorker.isDashboardInitialised
-        UiThread.Run(Sub() Forms.FrmDashboard.Show())
-        UiThread.WaitUntil(Function() SensorDataWorker.isDashboardInitialised)
-        ' The first download looks the address up itself; a dashboard started earlier is asked
-        ' again, as its half-hour timer does.
-        If Not firstStart Then UiThread.Run(Sub() AddressWorker.UpdateAddress())
+        ' The first download looks the address up.
+        UiThread.StartDashboard()
         UiThread.WaitUntil(Function() Forms.FrmDashboard.LblAddress.Text = "경기도 시흥시 배곧동")
 
         StandIn.Stop()
@@ -68,8 +63,7 @@ Public Class SettingsTests
         Dim settings As SYNONIX.My.MySettings = SYNONIX.My.MySettings.Default
         Dim saved As String = settings.DisplayedTimeZone
         StandIn.Write("sensor.csv", StandIn.SensorReadings(120, Date.UtcNow))
-        UiThread.Run(Sub() Forms.FrmDashboard.Show())
-        UiThread.WaitUntil(Function() SensorDataWorker.isDashboardInitialised AndAlso Not SensorDataManager.DataRealtime.IsEmpty)
+        UiThread.StartDashboard()
         Try
             SaveZone(TimeZoneInfo.FindSystemTimeZoneById("Asia/Seoul"))
             AssertDashboardTimes(9)
