@@ -56,10 +56,10 @@ End Enum
 
 Public Enum DlgIcon
     AppDefault = 0
-    AppError = 1
-    Infomation = 2
-    Question = 3
-    Warning = 4
+    AppError = 16
+    Question = 32
+    Warning = 48
+    Infomation = 64
 End Enum
 
 Public Enum DlgAlertSound

@@ -124,9 +124,9 @@ Public Module CustomMessageBoxModule
             .Heading = msgHeading
             .Body = msgBody
             .Buttons = msgButtons
-            ' The enum value carries over by its number, so DlgIcon members must share
-            ' MessageBoxIcon's numbers for the same meaning; an unmatched number becomes an
-            ' unnamed DlgIcon value.
+            ' The enum value carries over by its number; DlgIcon's members share MessageBoxIcon's
+            ' numbers (Error 16, Question 32, Warning 48, Information 64), and None (0) is
+            ' AppDefault.
             .Icon = msgIcon ' MessageBoxIcon is converted directly to DlgIcon.
         End With
         Dim msgDialog As New FrmMessageBox(customMBRef)

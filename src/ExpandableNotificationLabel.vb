@@ -27,9 +27,9 @@ Public Class ExpandableNotificationLabel
         LblHeading.Text = notice.Heading
         LblToggleView.Text = ArrowDown
         LblBody.Text = notice.Body
-        IsOpen = (Name = FrmStackedMessageBox.LastOpenedNotice)
         LblBody.Visible = False
         Me.Height = 30 * dpi
+        If Name = FrmStackedMessageBox.LastOpenedNotice Then Open()
 
         BackColor = notice.Level
 

@@ -23,6 +23,9 @@ Module ServerNoticeWorker
             Dim reader As New StreamReader(response.GetResponseStream())
 
             e.Result = reader.ReadToEnd()
+            ' Mono frees the connection only when the response is closed; with two left open, every
+            ' later request to the same host waits until it times out.
+            response.Close()
         Catch ex As Exception
             ' On any failure the result is "-1", so the completed handler always gets a string to
             ' pass on.

@@ -64,7 +64,9 @@ Public Class StandInServer
         ElseIf urlPath.EndsWith("/queryDFSRSS.jsp") Then
             AnswerIf(ctx, WeatherRss(), "text/xml")
         ElseIf urlPath.EndsWith("/geocode/json") Then
-            AnswerIf(ctx, Geocode(q("latlng"), q("key")), "application/json")
+            Dim body As String = Geocode(q("latlng"), q("key"))
+            ' A denied key answers 403 with the denial, so the client's download fails and raises its notice.
+            If body IsNot Nothing AndAlso body.Contains("REQUEST_DENIED") Then Answer(ctx, 403, body, "application/json") Else AnswerIf(ctx, body, "application/json")
         ElseIf urlPath.EndsWith("/notice.txt") Then
             ' A missing notice file is an empty notice, not an error.
             Dim file As String = DataPath("notice.txt")

@@ -6,6 +6,11 @@ Public NotInheritable Class UiThread
     Private Shared ReadOnly context As SynchronizationContext = StartLoop()
 
     Private Shared Function StartLoop() As SynchronizationContext
+        ' Without a sound card, Mono's sound player spins on a thread-pool thread for good, which
+        ' starves the program's workers; ALSA's null device takes the program's sounds instead.
+        Dim alsaConfig As String = Path.Combine(Path.GetTempPath(), "synonix-alsa-null.conf")
+        File.WriteAllText(alsaConfig, "pcm.!default { type null }" & vbLf)
+        Environment.SetEnvironmentVariable("ALSA_CONFIG_PATH", alsaConfig)
         Dim ready As New ManualResetEvent(False)
         Dim loopContext As SynchronizationContext = Nothing
         Dim t As New Thread(Sub()
