@@ -1,8 +1,4 @@
 Public Class SensorDataTests
-    Private Shared Sub Click(control As Control, Optional handler As String = "OnClick")
-        control.GetType.GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
-    End Sub
-
     <Fact>
     Public Sub StartShowsLatestReadingAverageGradeAndCharts()
         Dim t As Date = StandIn.ThisMinute
@@ -31,12 +27,12 @@ Public Class SensorDataTests
         StandIn.Write("sensor.csv", StandIn.SensorReadings(5, StandIn.ThisMinute))
         Dim dashboard As FrmDashboard = UiThread.StartDashboard()
         UiThread.Run(Sub()
-                         Click(dashboard.TabWeather.LblText)
+                         UiThread.Raise(dashboard.TabWeather.LblText, "OnClick")
                          Assert.True(dashboard.PnlWeather.Visible)
                          Assert.False(dashboard.PnlSensor.Visible)
-                         Click(dashboard.TabStats, "OnMouseEnter")
+                         UiThread.Raise(dashboard.TabStats, "OnMouseEnter")
                          Assert.Equal(Color.Black, dashboard.TabStats.LblText.ForeColor)
-                         Click(dashboard.PnlTabHeader, "OnMouseEnter")
+                         UiThread.Raise(dashboard.PnlTabHeader, "OnMouseEnter")
                          Assert.Equal(Color.Gray, dashboard.TabStats.LblText.ForeColor)
                      End Sub)
     End Sub

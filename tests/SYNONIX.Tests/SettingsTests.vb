@@ -108,17 +108,13 @@ Public Class SettingsTests
         UiThread.Run(Sub()
                          Dim window As FrmSettingsTimeZone = Forms.FrmSettingsTimeZone
                          Dim status As ToolStripStatusLabel = window.ToolStripStatusLabel1
-                         Mouse(window.btnSave, "OnMouseEnter")
+                         UiThread.Raise(window.btnSave, "OnMouseEnter")
                          Assert.Equal("선택하신 국가명 / 지역명에 따라 시간 표시 기준을 변경합니다.", status.Text)
-                         Mouse(window.btnSave, "OnMouseLeave")
+                         UiThread.Raise(window.btnSave, "OnMouseLeave")
                          Assert.Equal(window.LabelToolTip1.IdleText, status.Text)
                          ' A control with an empty tip keeps the idle text.
-                         Mouse(window.cbxTZone, "OnMouseEnter")
+                         UiThread.Raise(window.cbxTZone, "OnMouseEnter")
                          Assert.Equal(window.LabelToolTip1.IdleText, status.Text)
                      End Sub)
-    End Sub
-
-    Private Shared Sub Mouse(control As Control, handler As String)
-        GetType(Control).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
     End Sub
 End Class

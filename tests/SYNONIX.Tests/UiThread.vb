@@ -62,6 +62,13 @@ Public NotInheritable Class UiThread
     End Sub
 
     ''' <summary>
+    ''' Raises a control's event as the mouse would, through its protected On… method.
+    ''' </summary>
+    Public Shared Sub Raise(control As Control, handler As String)
+        GetType(Control).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
     ''' Waits until the sensor data worker has no job left queued.
     ''' </summary>
     Public Shared Sub WaitForSensorJobs()
