@@ -56,7 +56,8 @@ Public Class FrmDashboard
     End Sub
 
     ''' <summary>
-    ''' Shows the latest valid realtime reading and grades it.
+    ''' Shows the latest valid realtime reading; its grade is the hour's average, which
+    ''' AqiCalculation.CalculateAqiAverage shows.
     ''' </summary>
     Public Sub UpdateDashboard()
         If SensorDataManager.DataRealtime.IsEmpty Then Return
@@ -65,9 +66,6 @@ Public Class FrmDashboard
         LblPm10.Text = entry.Pm10.ToString
         LblTemperature.Text = entry.Temperature.ToString
         LblMeasuredTime.Text = "측정 시각: " & SensorDataManager.DataRealtime.LastDisplayTime
-        AqiCalculation.Pm25Data.UpdateFromPm(entry.Pm25)
-        AqiCalculation.Pm10Data.UpdateFromPm(entry.Pm10)
-        ShowGrades()
         UpdateDateStatus(DateStatus.Sensor)
     End Sub
 
