@@ -1,5 +1,5 @@
 ' Stand-in for the LiveCharts chart package, which no package registry here serves. It holds the
-' values and series that the program hands it and draws nothing beyond a plain control.
+' values and series that the program hands it and draws them as lines through ZedGraph.
 
 Namespace LiveCharts
     ''' <summary>
@@ -28,8 +28,43 @@ End Namespace
 
 Namespace LiveCharts.WinForms
     Public Class CartesianChart
-        Inherits Control
-        Public Property Series As New SeriesCollection
+        Inherits ZedGraph.ZedGraphControl
+        Private _series As New SeriesCollection
         Public Property AxisX As New List(Of Wpf.Axis) From {New Wpf.Axis}
+
+        Public Property Series As SeriesCollection
+            Get
+                Return _series
+            End Get
+            Set(value As SeriesCollection)
+                _series = value
+                Invalidate()
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Builds the curves from Series, their values and the X labels as they stand now, so
+        ''' values added after Series was set are drawn too. A NaN value breaks its line.
+        ''' </summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            Dim pane As ZedGraph.GraphPane = GraphPane
+            pane.IsFontsScaled = False
+            pane.Title.IsVisible = False
+            pane.XAxis.Title.IsVisible = False
+            pane.YAxis.Title.IsVisible = False
+            pane.CurveList.Clear()
+            Dim colours() As Drawing.Color = {Drawing.Color.SteelBlue, Drawing.Color.OrangeRed, Drawing.Color.SeaGreen}
+            For i As Integer = 0 To Series.Count - 1
+                Dim points As New ZedGraph.PointPairList
+                For j As Integer = 0 To Series(i).Values.Count - 1
+                    points.Add(j + 1, CDbl(Series(i).Values(j)))
+                Next
+                pane.AddCurve(Series(i).Title, points, colours(i Mod colours.Length), ZedGraph.SymbolType.None)
+            Next
+            pane.XAxis.Type = ZedGraph.AxisType.Text
+            pane.XAxis.Scale.TextLabels = If(AxisX(0).Labels Is Nothing, {}, AxisX(0).Labels.ToArray)
+            pane.AxisChange(e.Graphics)
+            MyBase.OnPaint(e)
+        End Sub
     End Class
 End Namespace
