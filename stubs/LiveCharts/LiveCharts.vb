@@ -31,6 +31,15 @@ Namespace LiveCharts.WinForms
         Inherits ZedGraph.ZedGraphControl
         Private _series As New SeriesCollection
         Public Property AxisX As New List(Of Wpf.Axis) From {New Wpf.Axis}
+        Private Shared ReadOnly colours() As Drawing.Color = {Drawing.Color.SteelBlue, Drawing.Color.OrangeRed, Drawing.Color.SeaGreen}
+
+        Public Sub New()
+            GraphPane.IsFontsScaled = False
+            GraphPane.Title.IsVisible = False
+            GraphPane.XAxis.Title.IsVisible = False
+            GraphPane.YAxis.Title.IsVisible = False
+            GraphPane.XAxis.Type = ZedGraph.AxisType.Text
+        End Sub
 
         Public Property Series As SeriesCollection
             Get
@@ -48,12 +57,7 @@ Namespace LiveCharts.WinForms
         ''' </summary>
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             Dim pane As ZedGraph.GraphPane = GraphPane
-            pane.IsFontsScaled = False
-            pane.Title.IsVisible = False
-            pane.XAxis.Title.IsVisible = False
-            pane.YAxis.Title.IsVisible = False
             pane.CurveList.Clear()
-            Dim colours() As Drawing.Color = {Drawing.Color.SteelBlue, Drawing.Color.OrangeRed, Drawing.Color.SeaGreen}
             For i As Integer = 0 To Series.Count - 1
                 Dim points As New ZedGraph.PointPairList
                 For j As Integer = 0 To Series(i).Values.Count - 1
@@ -61,7 +65,6 @@ Namespace LiveCharts.WinForms
                 Next
                 pane.AddCurve(Series(i).Title, points, colours(i Mod colours.Length), ZedGraph.SymbolType.None)
             Next
-            pane.XAxis.Type = ZedGraph.AxisType.Text
             pane.XAxis.Scale.TextLabels = If(AxisX(0).Labels Is Nothing, {}, AxisX(0).Labels.ToArray)
             pane.AxisChange(e.Graphics)
             MyBase.OnPaint(e)
