@@ -43,8 +43,10 @@ Public Class AppUpdateInfo
             wRequest.Method = "HEAD"
             ' A HEAD request gets the size without downloading the file, e.g. 5242880 bytes / 1024
             ' / 1024 = 5 MB.
-            Dim fSize As Double = wRequest.GetResponse().ContentLength / 1024 / 1024
-            _FileSizeString = Math.Round(fSize, 2) & " MB"
+            Using wResponse As WebResponse = wRequest.GetResponse()
+                Dim fSize As Double = wResponse.ContentLength / 1024 / 1024
+                _FileSizeString = Math.Round(fSize, 2) & " MB"
+            End Using
         End If
 
     End Sub

@@ -15,7 +15,8 @@ Module AppUpdateWorker
     End Sub
 
     Private Sub AppUpdateWorker_RunWorkerComplete(sender As Object, e As RunWorkerCompletedEventArgs) Handles UpdateWorker.RunWorkerCompleted
-        If Not AppUpdate.IsAvailable Then Exit Sub
+        ' A failed fetch or size request leaves AppUpdate as it was, so the check ends here.
+        If e.Error IsNot Nothing OrElse Not AppUpdate.IsAvailable Then Exit Sub
         ' ShowDialog on a form that is already visible throws, so an open update window is brought
         ' forward instead.
         If FrmUpdate.Visible Then

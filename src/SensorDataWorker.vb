@@ -89,17 +89,18 @@ Friend Module SensorDataWorker
                         sEntry.FieldDate(val)
                     Case "1"
                         Dim parsedVal As Double
-                        ' A failed parse stores 0, not NaN.
-                        Double.TryParse(val, parsedVal)
+                        ' The feed writes a decimal point whatever the local culture. A failed parse
+                        ' stores 0, not NaN.
+                        Double.TryParse(val, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, parsedVal)
                         ' Average feeds are rounded to three places, e.g. 12.34567 becomes 12.346.
                         sEntry.Field1(If(selectedDataSet >= SensorFeed.DailyAverage, Math.Round(parsedVal, 3), parsedVal))
                     Case "2"
                         Dim parsedVal As Double
-                        Double.TryParse(val, parsedVal)
+                        Double.TryParse(val, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, parsedVal)
                         sEntry.Field2(If(selectedDataSet >= SensorFeed.DailyAverage, Math.Round(parsedVal, 3), parsedVal))
                     Case "3"
                         Dim parsedVal As Double
-                        Double.TryParse(val, parsedVal)
+                        Double.TryParse(val, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, parsedVal)
                         sEntry.Field3(If(selectedDataSet >= SensorFeed.DailyAverage, Math.Round(parsedVal, 3), parsedVal))
                     Case "4"
                         sEntry.Field4(val)
@@ -113,7 +114,8 @@ Friend Module SensorDataWorker
     End Sub
 
     Private Sub SensorDataWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles SensorDataWorker.RunWorkerCompleted
-        If String.IsNullOrEmpty(jsonData) AndAlso NetworkManager.NetworkState = NetStates.Online Then
+        ' A job that threw is a failure whatever jsonData holds, so no partial cache is written.
+        If e.Error IsNot Nothing OrElse (String.IsNullOrEmpty(jsonData) AndAlso NetworkManager.NetworkState = NetStates.Online) Then
             ' Realtime and daily failures share the realtime notice category.
             If jobQueue(0).SelectedDataset = SensorFeed.Realtime OrElse jobQueue(0).SelectedDataset = SensorFeed.DailyAverage Then
                 NoticeCentre.NoticeCentreManager.AddNotice(NoticeCentre.NoticeCategory.SensorApiRealtime, False, Nothing, False)

@@ -7,11 +7,13 @@ Module WeatherDataWorker
     Private useCachedData As Boolean
 
     Public Sub DownloadWeatherData()
+        ' A request that arrives while a download is running is dropped, not queued, and leaves
+        ' the running download's mode as it is.
+        If WeatherWorker.IsBusy Then Exit Sub
         ' Offline state is captured here, on the calling thread, before the worker starts. DoWork
         ' also sets this flag when it falls back to the cache.
         useCachedData = NetworkManager.NetworkState = NetStates.Offline
-        ' A request that arrives while a download is running is dropped, not queued.
-        If Not WeatherWorker.IsBusy Then WeatherWorker.RunWorkerAsync()
+        WeatherWorker.RunWorkerAsync()
     End Sub
 
     Private Sub DownloadWeather(sender As Object, e As DoWorkEventArgs) Handles WeatherWorker.DoWork
@@ -57,6 +59,8 @@ Module WeatherDataWorker
     End Sub
 
     Private Sub WorkerUpdateWeather_RunWorkerComplete(sender As Object, e As RunWorkerCompletedEventArgs) Handles WeatherWorker.RunWorkerCompleted
+        ' Text that failed to parse is a failed download, though the data before it stays shown.
+        If e.Error IsNot Nothing Then NoticeCentre.NoticeCentreManager.AddNotice(NoticeCentre.NoticeCategory.WeatherApi, True, Nothing, False)
         ' When nothing was loaded, the weather controls and the icon are hidden rather than left
         ' showing stale values.
         If WeatherManager.DataWeather.HasData() Then

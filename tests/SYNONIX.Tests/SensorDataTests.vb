@@ -43,14 +43,21 @@ Public Class SensorDataTests
         Dim csv As String = StandIn.SensorReadings(120, t.AddMinutes(-3))
         StandIn.Write("sensor.csv", csv)
         Dim dashboard As FrmDashboard = UiThread.StartDashboard()
-        StandIn.Write("sensor.csv", csv & StandIn.Reading(t.AddMinutes(-2), "12", "24") & StandIn.Reading(t.AddMinutes(-1), "13", "26"))
+        StandIn.Write("sensor.csv", csv & StandIn.Reading(t.AddMinutes(-2), "12.5", "24") & StandIn.Reading(t.AddMinutes(-1), "13", "26"))
 
-        UiThread.Run(Sub() SensorDataWorker.DownloadSensorData(SensorFeed.Realtime))
-        UiThread.WaitForSensorJobs()
+        ' The feed's decimal point holds where the comma is the decimal separator.
+        Dim culture As Globalization.CultureInfo = Globalization.CultureInfo.DefaultThreadCurrentCulture
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            UiThread.Run(Sub() SensorDataWorker.DownloadSensorData(SensorFeed.Realtime))
+            UiThread.WaitForSensorJobs()
+        Finally
+            Globalization.CultureInfo.DefaultThreadCurrentCulture = culture
+        End Try
         UiThread.Run(Sub()
                          Dim realtime As SensorDataset = SensorDataManager.DataRealtime
                          Assert.Equal(SensorDataManager.RealtimeLimit, realtime.Count)
-                         Assert.Equal({12.0, 13.0}, realtime.PM25.Skip(118))
+                         Assert.Equal({12.5, 13.0}, realtime.PM25.Skip(118))
                          Assert.Equal("13", dashboard.LblPm25.Text)
                      End Sub)
     End Sub
@@ -83,6 +90,19 @@ Public Class SensorDataTests
                          Assert.Equal(20.0, SensorDataManager.DataRealtime.PM10(0))
                          Assert.Equal("30", dashboard.LblPm25.Text)
                      End Sub)
+
+        ' Offline, a cache file that another program holds is a failed read.
+        UiThread.Run(Sub() NoticeCentre.NoticeCentreManager.RemoveNotice(NoticeCentre.NoticeCategory.SensorApiRealtime))
+        NetworkManager.NetworkState = NetStates.Offline
+        Try
+            Using lock As New FileStream(cache, FileMode.Open, FileAccess.Read, FileShare.None)
+                UiThread.Run(Sub() SensorDataWorker.DownloadSensorData(SensorFeed.Realtime))
+                UiThread.WaitForSensorJobs()
+            End Using
+        Finally
+            NetworkManager.NetworkState = NetStates.Online
+        End Try
+        Assert.NotNull(NoticeCentre.NoticeCentreManager.GetNotice(NoticeCentre.NoticeCategory.SensorApiRealtime))
 
         For Each feed As SensorFeed In {SensorFeed.Realtime, SensorFeed.DailyAverage, SensorFeed.WeeklyAverage}
             File.Delete(SensorDataManager.CachePath(feed))

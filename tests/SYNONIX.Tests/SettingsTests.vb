@@ -47,6 +47,12 @@ Public Class SettingsTests
                 UiThread.Run(Sub() Forms.FrmUpdate.Close())
             End Try
 
+            ' A download that cannot be sized fails the check; the last update is not shown again.
+            StandIn.Write("update.txt", "version=1.3.0" & vbLf & "download32=missing.zip" & vbLf & "download64=missing.zip")
+            UiThread.Run(Sub() AppUpdateWorker.CheckAppUpdate())
+            UiThread.WaitWhileBusy(GetType(AppUpdateWorker), "UpdateWorker")
+            Assert.False(UiThread.Eval(Function() Forms.FrmUpdate.Visible))
+
             StandIn.Write("update.txt", "version=0.9.0" & vbLf & "download32=setup.zip" & vbLf & "download64=setup.zip")
             UiThread.Run(Sub() AppUpdateWorker.CheckAppUpdate())
             UiThread.WaitUntil(Function() AppUpdateWorker.AppUpdate.Version = "0.9.0")
@@ -54,6 +60,7 @@ Public Class SettingsTests
             Thread.Sleep(300)
             Assert.False(UiThread.Eval(Function() Forms.FrmUpdate.Visible))
         Finally
+            UiThread.Run(Sub() If Forms.FrmUpdate.Visible Then Forms.FrmUpdate.Close())
             StandIn.Remove("update.txt")
         End Try
     End Sub
