@@ -25,7 +25,7 @@ Friend Module SensorDataWorker
         If jobQueue.Count = 1 Then SensorDataWorker.RunWorkerAsync(jobQueue(0))
     End Sub
 
-    Private Sub SenosrDataWorker_DoWork(sender As Object, e As DoWorkEventArgs) Handles SensorDataWorker.DoWork
+    Private Sub SensorDataWorker_DoWork(sender As Object, e As DoWorkEventArgs) Handles SensorDataWorker.DoWork
         DownloadJson(e.Argument)
     End Sub
 

@@ -26,7 +26,7 @@ Partial Class WeatherForecastDisplay
         Me.LblDay = New System.Windows.Forms.Label()
         Me.LblWindSpeed = New System.Windows.Forms.Label()
         Me.LblHumidity = New System.Windows.Forms.Label()
-        Me.LblPrecipatation = New System.Windows.Forms.Label()
+        Me.LblPrecipitation = New System.Windows.Forms.Label()
         Me.LblTemperature = New System.Windows.Forms.Label()
         Me.LblConditionText = New System.Windows.Forms.Label()
         Me.PbxConditionImage = New System.Windows.Forms.PictureBox()
@@ -75,15 +75,15 @@ Partial Class WeatherForecastDisplay
         Me.LblHumidity.TabIndex = 5
         Me.LblHumidity.Text = "습도 (%)"
         '
-        'LblPrecipatation
+        'LblPrecipitation
         '
-        Me.LblPrecipatation.AutoSize = True
-        Me.LblPrecipatation.Font = New System.Drawing.Font("Microsoft NeoGothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LblPrecipatation.Location = New System.Drawing.Point(3, 153)
-        Me.LblPrecipatation.Name = "LblPrecipatation"
-        Me.LblPrecipatation.Size = New System.Drawing.Size(83, 17)
-        Me.LblPrecipatation.TabIndex = 4
-        Me.LblPrecipatation.Text = "강수 확률 (%)"
+        Me.LblPrecipitation.AutoSize = True
+        Me.LblPrecipitation.Font = New System.Drawing.Font("Microsoft NeoGothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblPrecipitation.Location = New System.Drawing.Point(3, 153)
+        Me.LblPrecipitation.Name = "LblPrecipitation"
+        Me.LblPrecipitation.Size = New System.Drawing.Size(83, 17)
+        Me.LblPrecipitation.TabIndex = 4
+        Me.LblPrecipitation.Text = "강수 확률 (%)"
         '
         'LblTemperature
         '
@@ -136,7 +136,7 @@ Partial Class WeatherForecastDisplay
         Me.Controls.Add(Me.PbxConditionImage)
         Me.Controls.Add(Me.LblHumidity)
         Me.Controls.Add(Me.LblConditionText)
-        Me.Controls.Add(Me.LblPrecipatation)
+        Me.Controls.Add(Me.LblPrecipitation)
         Me.Controls.Add(Me.LblTemperature)
         Me.Name = "WeatherForecastDisplay"
         Me.Size = New System.Drawing.Size(94, 330)
@@ -151,7 +151,7 @@ Partial Class WeatherForecastDisplay
     Friend WithEvents LblDay As Label
     Friend WithEvents LblWindSpeed As Label
     Friend WithEvents LblHumidity As Label
-    Friend WithEvents LblPrecipatation As Label
+    Friend WithEvents LblPrecipitation As Label
     Friend WithEvents LblTemperature As Label
     Friend WithEvents LblConditionText As Label
     Friend WithEvents PbxConditionImage As PictureBox

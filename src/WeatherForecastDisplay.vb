@@ -50,7 +50,7 @@ Public Class WeatherForecastDisplay
         SetHour(value.ParsedHour(False))
         SetTemperature(value.Temperature)
         SetCondition(value.Condition)
-        SetPrecipatation(value.Precipitation)
+        SetPrecipitation(value.Precipitation)
         SetWindSpeed(value.WindSpeed)
         SetHumidity(value.Humidity)
         SetConditionImage(value.ConditionImage)
@@ -70,8 +70,8 @@ Public Class WeatherForecastDisplay
         ' Example: "21" shows as "21 °C".
         LblTemperature.Text = value + " °C"
     End Sub
-    Public Sub SetPrecipatation(value As String)
-        LblPrecipatation.Text = value + " %"
+    Public Sub SetPrecipitation(value As String)
+        LblPrecipitation.Text = value + " %"
     End Sub
     Public Sub SetHumidity(value As String)
         LblHumidity.Text = value + " %"

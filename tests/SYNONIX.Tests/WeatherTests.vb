@@ -28,7 +28,7 @@ Public Class WeatherTests
                          Assert.Equal({"오늘", "내일", "모레", "12/31"}((entries(1).SourceDate.Date - WeatherManager.CurrentKst.Date).Days), column.LblDay.Text)
                          Assert.Equal("구름 많음", column.LblConditionText.Text)
                          Assert.Equal("3.0 °C", column.LblTemperature.Text)
-                         Assert.Equal("20 %", column.LblPrecipatation.Text)
+                         Assert.Equal("20 %", column.LblPrecipitation.Text)
                          Assert.Equal("55 %", column.LblHumidity.Text)
                          Assert.Equal("2.4 m/s", column.LblWindSpeed.Text)
                          Assert.NotNull(column.PbxWindDirection.Image)
