@@ -7,7 +7,7 @@ Module ModifyProgressBarColor
         Const WM_USER As Integer = &H400
         Const PBM_SETSTATE As Integer = (WM_USER + 16)
         ' PBM_SETSTATE is WM_USER + 16, &H410; the state travels in wParam and lParam stays zero.
-        SendMessage(pBar.Handle, CUInt(PBM_SETSTATE), CType(state, IntPtr), IntPtr.Zero)
+        SendMessage(pBar.Handle, PBM_SETSTATE, CType(state, IntPtr), IntPtr.Zero)
     End Sub
     <DllImport("user32.dll", CharSet:=CharSet.Auto)>
     Private Function SendMessage(hWnd As IntPtr, Msg As UInteger, w As IntPtr, l As IntPtr) As IntPtr

@@ -84,13 +84,11 @@ Public Class TabHeaderButton
 
     Public Shared Operator =(controlA As TabHeaderButton, controlB As TabHeaderButton)
         ' Equality compares Name only, so buttons sharing a Name count as equal.
-        Dim result As Boolean = If(controlA.Name = controlB.Name, True, False)
-        Return result
+        Return controlA.Name = controlB.Name
     End Operator
 
     Public Shared Operator <>(controlA As TabHeaderButton, controlB As TabHeaderButton)
-        Dim result As Boolean = If(controlA.Name = controlB.Name, False, True)
-        Return result
+        Return controlA.Name <> controlB.Name
     End Operator
 
     ''' <summary>

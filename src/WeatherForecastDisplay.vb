@@ -39,8 +39,7 @@ Public Class WeatherForecastDisplay
                 Case "Label"
                     c.Text = String.Empty
                 Case "PictureBox"
-                    Dim p As PictureBox = CType(c, PictureBox)
-                    p.Image = Nothing
+                    CType(c, PictureBox).Image = Nothing
             End Select
         Next
     End Sub
